@@ -126,9 +126,40 @@ Public Class Form1
     End Sub
 
     Private Sub SaveSettings()
+        Dim intCount As Integer
+        Using rw As New Resources.ResXResourceWriter(strProgramDataFolder + "\Settings.resx")
+            ' An empty priority cell is left out, so it comes back as Nothing and Save still drops it.
+            For x = 0 To 2
+                If TypeOf grdTop3Priorities.Rows(x).Cells(0).Value Is String Then
+                    rw.AddResource("Priority" & x, grdTop3Priorities.Rows(x).Cells(0).Value)
+                End If
+            Next
+            For x = 0 To grdOtherToDos.Rows.Count - 1
+                If grdOtherToDos.Rows(x).Cells(0).Value <> "" Then
+                    rw.AddResource("ToDo" & intCount, grdOtherToDos.Rows(x).Cells(0).Value)
+                    intCount += 1
+                End If
+            Next
+            rw.AddResource("Notes", txtAdditionalNotes.Text)
+        End Using
     End Sub
 
     Private Sub RestoreSettings()
+        Dim intCount As Integer
+        If File.Exists(strProgramDataFolder + "\Settings.resx") Then
+            Using rs As New Resources.ResXResourceSet(strProgramDataFolder + "\Settings.resx")
+                For x = 0 To 2
+                    grdTop3Priorities.Rows(x).Cells(0).Value = rs.GetString("Priority" & x)
+                Next
+                ' Mono's grid is already editing its first cell: show it the restored value.
+                grdTop3Priorities.RefreshEdit()
+                Do While rs.GetString("ToDo" & intCount) IsNot Nothing
+                    grdOtherToDos.Rows.Add(rs.GetString("ToDo" & intCount))
+                    intCount += 1
+                Loop
+                txtAdditionalNotes.Text = rs.GetString("Notes")
+            End Using
+        End If
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
