@@ -197,10 +197,13 @@ Public Class Form1
             strData += "----------------" + vbCrLf
 
             ' The grid always has exactly three rows (inserted at load, and users cannot add
-            ' rows). An empty cell's Value is Nothing, so the late-bound trim() throws and the
-            ' Catch drops that line instead of writing a blank one.
+            ' rows). An empty cell's Value is Nothing, or "" once Mono's grid has ended an edit on
+            ' it (it edits the first cell from the start); either way that line is dropped.
             For x = 0 To 2
                 Try
+                    If grdTop3Priorities.Rows(x).Cells(0).Value = "" Then
+                        Continue For
+                    End If
                     strData += grdTop3Priorities.Rows(x).Cells(0).Value.trim() & vbCrLf
                 Catch ex As Exception
 
