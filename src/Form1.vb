@@ -128,9 +128,9 @@ Public Class Form1
     Private Sub SaveSettings()
         Dim intCount As Integer
         Using rw As New Resources.ResXResourceWriter(strProgramDataFolder + "\Settings.resx")
-            ' An empty priority cell is left out, so it comes back as Nothing and Save still drops it.
+            ' Empty cells are left out: they come back as Nothing.
             For x = 0 To 2
-                If TypeOf grdTop3Priorities.Rows(x).Cells(0).Value Is String Then
+                If grdTop3Priorities.Rows(x).Cells(0).Value <> "" Then
                     rw.AddResource("Priority" & x, grdTop3Priorities.Rows(x).Cells(0).Value)
                 End If
             Next
