@@ -2,10 +2,11 @@ Module Module1
     Public strProgramDataFolder As String
 
     ''' <summary>
-    ''' Ends the whole program at once, without raising FormClosing again.
+    ''' Ends the whole program at once, without raising FormClosing again. (End can hang in
+    ''' Mono's shutdown when it runs after an unhandled exception; killing the process cannot.)
     ''' </summary>
     Public Sub KillApp()
-        End
+        Diagnostics.Process.GetCurrentProcess().Kill()
     End Sub
 
     ''' <summary>
