@@ -1,6 +1,6 @@
 Public Class SaveTests
     ''' <summary>
-    ''' Fills the planner, clicks SAVE, answers the Save dialog with a new file and returns its text.
+    ''' Clicks SAVE, answers the Save dialog with a new file and returns its text.
     ''' </summary>
     Function Save(f As Form1) As String
         Dim strFile = IO.Path.Combine(Environment.CurrentDirectory, "plan.txt")
