@@ -309,10 +309,10 @@ Public Class Form1
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutToolStripMenuItem.Click
-        Dim objLog As New frmAbout
-        objLog.strCompanyName = strCompanyName
-        objLog.strSoftwareName = Me.Text
-        objLog.ShowDialog()
+        Dim objAbout As New frmAbout
+        objAbout.strCompanyName = strCompanyName
+        objAbout.strSoftwareName = Me.Text
+        objAbout.ShowDialog()
     End Sub
 
     ''' <summary>
