@@ -188,7 +188,7 @@ Public Class Form1
 
 
             ' The picked date is written as M/d/yyyy, without zero padding.
-            strData = strData + vbCrLf + vbCrLf & "Today's Date" & vbCrLf & "------------" + vbCrLf + UCase(Date.Parse(DateTimePicker1.Value).ToString("M/d/yyyy"))
+            strData = strData + vbCrLf + vbCrLf & "Today's Date" & vbCrLf & "------------" + vbCrLf + UCase(DateTimePicker1.Value.ToString("M/d/yyyy"))
 
             strData += vbCrLf + vbCrLf
 
