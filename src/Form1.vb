@@ -29,10 +29,9 @@ Public Class Form1
 
         Dim rs As Resources.ResXResourceSet
 
-        ' The relative path resolves against the current directory, not the exe folder. Windows
-        ' file names ignore case, so this is the same file opened on the next line.
+        ' The relative path resolves against the current directory, not the exe folder.
         If File.Exists("resources.resx") Then
-            rs = New Resources.ResXResourceSet("Resources.resx")
+            rs = New Resources.ResXResourceSet("resources.resx")
             strAppName = rs.GetString("txtName")
             strCompanyName = rs.GetString("txtCompanyName")
             ' GetObject returns Nothing for a missing key, and Nothing converts to False, so an
